@@ -29,7 +29,7 @@ static FILE *conn(short index)
 static short exchange(short index, char *line, size_t size)
 {
     FILE *f = conn(index);
-    if (!f || write(fileno(f), line, strlen(line)) < 0 || !fgets(line, size, f))
+    if (!f || send(fileno(f), line, strlen(line), MSG_NOSIGNAL) < 0 || !fgets(line, size, f))
         return NOT_CONNECTED;
     line[strcspn(line, "\n")] = 0;
     return (short)atoi(line);
@@ -56,12 +56,25 @@ static short set(short index, const char *key, const char *text)
     return exchange(index, line, sizeof line);
 }
 
+/* Keys of the form "<field> <number>": a characteristic's field, or a register. */
+static short get_text(short index, const char *field, short no, char *text)
+{
+    char key[32];
+    snprintf(key, sizeof key, "%s %d", field, no);
+    return get(index, key, text);
+}
+
+static short set_text(short index, const char *field, short no, const char *text)
+{
+    char key[32];
+    snprintf(key, sizeof key, "%s %d", field, no);
+    return set(index, key, text);
+}
+
 static short get_double(short index, const char *field, short no, double *value)
 {
-    char key[32], text[TEXT_MAX + 1];
-    short code;
-    snprintf(key, sizeof key, "%s %d", field, no);
-    code = get(index, key, text);
+    char text[TEXT_MAX + 1];
+    short code = get_text(index, field, no, text);
     if (code == 0)
         *value = strtod(text, NULL);
     return code;
@@ -78,18 +91,16 @@ static short get_single(short index, const char *field, short no, float *value)
 
 static short set_double(short index, const char *field, short no, double value)
 {
-    char key[32], text[32];
-    snprintf(key, sizeof key, "%s %d", field, no);
+    char text[32];
     snprintf(text, sizeof text, "%.17g", value);
-    return set(index, key, text);
+    return set_text(index, field, no, text);
 }
 
 static short set_single(short index, const char *field, short no, float value)
 {
-    char key[32], text[32];
-    snprintf(key, sizeof key, "%s %d", field, no);
+    char text[32];
     snprintf(text, sizeof text, "%.9g", value);
-    return set(index, key, text);
+    return set_text(index, field, no, text);
 }
 
 short Control_DeInit(short index)
@@ -148,26 +159,9 @@ short Control_Set_Master1(short i, short c, float v) { return set_single(i, "mas
 short Control_Set_Master2(short i, short c, float v) { return set_single(i, "master2", c, v); }
 short Control_SetRegister(short i, short r, double v) { return set_double(i, "register", r, v); }
 
-short Control_Get_CharUnit(short i, short c, char *text)
-{
-    char key[32];
-    snprintf(key, sizeof key, "unit %d", c);
-    return get(i, key, text);
-}
-
-short Control_Get_CharName(short i, short c, char *text)
-{
-    char key[32];
-    snprintf(key, sizeof key, "name %d", c);
-    return get(i, key, text);
-}
-
-short Control_Set_CharUnit(short i, short c, const char *text)
-{
-    char key[32];
-    snprintf(key, sizeof key, "unit %d", c);
-    return set(i, key, text);
-}
+short Control_Get_CharUnit(short i, short c, char *text) { return get_text(i, "unit", c, text); }
+short Control_Get_CharName(short i, short c, char *text) { return get_text(i, "name", c, text); }
+short Control_Set_CharUnit(short i, short c, const char *text) { return set_text(i, "unit", c, text); }
 
 short Control_Read_RIDataSet(short i, short dataset, short sub, char *text)
 {
