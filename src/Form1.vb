@@ -63,9 +63,11 @@ Public Class Form1
     Private Sub Start_Stop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Start_Stop.Click
         Dim ReturnValue As Short
         If Start_Stop.Text = "Start" Then
-            ' CShort throws on a non-numeric port or one above 32767, before Control_Init is
+            ' A port that is not a number or is above 32767 is refused before Control_Init is
             ' called.
-            ReturnValue = Control_Init(0, TextBox1.Text, CShort(TextBox2.Text))
+            Dim Port As Short
+            If Not Short.TryParse(TextBox2.Text, Port) Then MsgBox("Wrong TCP-Port") : Exit Sub
+            ReturnValue = Control_Init(0, TextBox1.Text, Port)
             ' Only codes 1 and 2 abort. Any other return value switches the form to the connected
             ' state.
             Select Case ReturnValue
@@ -235,9 +237,11 @@ Public Class Form1
     End Sub
 
     Private Sub SetR1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetR1.Click
-        ' The return code is ignored, as in all the Set handlers. CDbl and CSng parse with the
-        ' current culture and throw on text they cannot convert.
-        Control_SetRegister(0, 1, CDbl(tbR1.Text))
+        ' The return code is ignored, as in all the Set handlers. Values are parsed with the
+        ' current culture; text that is not a number is refused with a message.
+        Dim Value As Double
+        If Not Double.TryParse(tbR1.Text, Value) Then MsgBox("Wrong Value") : Exit Sub
+        Control_SetRegister(0, 1, Value)
     End Sub
 
     Private Sub TestOrderChange_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TestOrderChange.Click
@@ -245,31 +249,45 @@ Public Class Form1
     End Sub
 
     Private Sub SetNom_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetNom.Click
-        Control_Set_Nominal(0, 1, CSng(tbNom.Text))
+        Dim Value As Single
+        If Not Single.TryParse(tbNom.Text, Value) Then MsgBox("Wrong Value") : Exit Sub
+        Control_Set_Nominal(0, 1, Value)
     End Sub
 
     Private Sub SetOSG_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetOSG.Click
-        Control_Set_USL(0, 1, CSng(tbOSG.Text))
+        Dim Value As Single
+        If Not Single.TryParse(tbOSG.Text, Value) Then MsgBox("Wrong Value") : Exit Sub
+        Control_Set_USL(0, 1, Value)
     End Sub
 
     Private Sub SetOEG_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetOEG.Click
-        Control_Set_UCL(0, 1, CSng(tbOEG.Text))
+        Dim Value As Single
+        If Not Single.TryParse(tbOEG.Text, Value) Then MsgBox("Wrong Value") : Exit Sub
+        Control_Set_UCL(0, 1, Value)
     End Sub
 
     Private Sub SetUEG_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetUEG.Click
-        Control_Set_LCL(0, 1, CSng(tbUEG.Text))
+        Dim Value As Single
+        If Not Single.TryParse(tbUEG.Text, Value) Then MsgBox("Wrong Value") : Exit Sub
+        Control_Set_LCL(0, 1, Value)
     End Sub
 
     Private Sub SetUSG_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetUSG.Click
-        Control_Set_LSL(0, 1, CSng(tbUSG.Text))
+        Dim Value As Single
+        If Not Single.TryParse(tbUSG.Text, Value) Then MsgBox("Wrong Value") : Exit Sub
+        Control_Set_LSL(0, 1, Value)
     End Sub
 
     Private Sub SetMaster1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetMaster1.Click
-        Control_Set_Master1(0, 1, CSng(tbMaster1.Text))
+        Dim Value As Single
+        If Not Single.TryParse(tbMaster1.Text, Value) Then MsgBox("Wrong Value") : Exit Sub
+        Control_Set_Master1(0, 1, Value)
     End Sub
 
     Private Sub SetMaster2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetMaster2.Click
-        Control_Set_Master2(0, 1, CSng(tbMaster2.Text))
+        Dim Value As Single
+        If Not Single.TryParse(tbMaster2.Text, Value) Then MsgBox("Wrong Value") : Exit Sub
+        Control_Set_Master2(0, 1, Value)
     End Sub
 
     Private Sub SetUnit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetUnit.Click

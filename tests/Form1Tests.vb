@@ -26,10 +26,12 @@ Public Class Form1Tests
     Public Sub Connect_RefusedHostOrPortKeepsTheForm_ElseShowsGroupsAndStartsTheLoop()
         Using Session As New GaugeSession()
             Session.Control(Of TextBox)("TextBox1").Text = "no such host"
-            Assert.Equal("Wrong Hostname / IP-Address", Session.StartRefused())
+            Assert.Equal("Wrong Hostname / IP-Address", Session.ClickRefused("Start_Stop"))
             Session.Control(Of TextBox)("TextBox1").Text = "127.0.0.1"
             Session.Control(Of TextBox)("TextBox2").Text = CStr(Session.Port + 1)
-            Assert.Equal("Connection could not be created", Session.StartRefused())
+            Assert.Equal("Connection could not be created", Session.ClickRefused("Start_Stop"))
+            Session.Control(Of TextBox)("TextBox2").Text = "40000"
+            Assert.Equal("Wrong TCP-Port", Session.ClickRefused("Start_Stop"))
             Assert.Equal("Start", Session.Text("Start_Stop"))
             Assert.Equal({False}, Shown(Session))
 
@@ -89,6 +91,8 @@ Public Class Form1Tests
             Next
             Assert.True(Session.Pump(Function() Values.All(Function(Pair) Session.Text("lb" & Pair.Key) = Pair.Value)),
                         String.Join(", ", Values.Keys.Select(Function(Key) Session.Text("lb" & Key))))
+            Session.Control(Of TextBox)("tbNom").Text = ""
+            Assert.Equal("Wrong Value", Session.ClickRefused("SetNom"))
         End Using
     End Sub
 
@@ -99,6 +103,8 @@ Public Class Form1Tests
             Session.Control(Of TextBox)("tbR1").Text = "12.5"
             Session.Click("SetR1")
             Assert.True(Session.Pump(Function() Session.Text("lbR1") = "12.5"), Session.Text("lbR1"))
+            Session.Control(Of TextBox)("tbR1").Text = "abc"
+            Assert.Equal("Wrong Value", Session.ClickRefused("SetR1"))
         End Using
     End Sub
 

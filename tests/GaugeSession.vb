@@ -86,8 +86,8 @@ Friend NotInheritable Class GaugeSession
         Expect("connected")
     End Sub
 
-    ''' <summary>Clicks Start where Form1 answers with a MsgBox; closes it and returns its text.</summary>
-    Public Function StartRefused() As String
+    ''' <summary>Clicks a button that Form1 answers with a MsgBox; closes it and returns its text.</summary>
+    Public Function ClickRefused(Name As String) As String
         Dim Message As String = Nothing
         Dim Closer As New Windows.Forms.Timer With {.Interval = 50}
         AddHandler Closer.Tick,
@@ -102,8 +102,11 @@ Friend NotInheritable Class GaugeSession
                 Next
             End Sub
         Closer.Start()
-        Click("Start_Stop")
-        Closer.Dispose()
+        Try
+            Click(Name)
+        Finally
+            Closer.Dispose()
+        End Try
         Return Message
     End Function
 
