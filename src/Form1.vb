@@ -114,6 +114,7 @@ Public Class Form1
         Dim STest As New StringBuilder(100)
         Dim Value As Double
         Dim ReturnValue As Short
+        Dim CharNo As Short
         ' All limits and masters come back as Single. The measured value and the register come
         ' back as Double.
         Dim L As Single
@@ -226,10 +227,9 @@ Public Class Form1
         End If
 
         ' This loop drains every pending triggered value on each tick and stops at the first
-        ' nonzero return. ReturnValue receives the characteristic number here, so a row reads for
-        ' example "C1   /   0.005".
-        While Control_Get_GTrigVal(0, ReturnValue, Value) = 0
-            ListBox1.Items.Add("C" & ReturnValue.ToString & "   /   " & Value.ToString)
+        ' nonzero return. A row reads for example "C1   /   0.005".
+        While Control_Get_GTrigVal(0, CharNo, Value) = 0
+            ListBox1.Items.Add("C" & CharNo.ToString & "   /   " & Value.ToString)
             ' Selecting the last row keeps the newest value in view. The list is only cleared on
             ' the next Start.
             ListBox1.SelectedIndex = ListBox1.Items.Count - 1
