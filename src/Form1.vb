@@ -133,8 +133,7 @@ Public Class Form1
             Else
                 lbNom.Text = "Error " & ReturnValue.ToString
             End If
-            ' The label names do not match the calls. OSG shows USL, OEG shows UCL, UEG shows LCL
-            ' and USG shows LSL.
+            ' OSG, OEG, UEG and USG are the German abbreviations of USL, UCL, LCL and LSL.
             ReturnValue = Control_Get_USL(0, 1, L)
             If ReturnValue = 0 Then
                 lbOSG.Text = L.ToString
