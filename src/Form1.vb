@@ -111,7 +111,7 @@ Public Class Form1
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         ' One buffer is reused for every text read. Each label shows the buffer only when its own
         ' call returned 0.
-        Dim STest As New StringBuilder(100)
+        Dim TextBuffer As New StringBuilder(100)
         Dim Value As Double
         Dim ReturnValue As Short
         Dim CharNo As Short
@@ -174,16 +174,16 @@ Public Class Form1
                 lbMaster2.Text = "Error " & ReturnValue.ToString
             End If
 
-            ReturnValue = Control_Get_CharUnit(0, 1, STest)
+            ReturnValue = Control_Get_CharUnit(0, 1, TextBuffer)
             If ReturnValue = 0 Then
-                lbUnit.Text = STest.ToString
+                lbUnit.Text = TextBuffer.ToString
             Else
                 lbUnit.Text = "Error " & ReturnValue.ToString
             End If
 
-            ReturnValue = Control_Get_CharName(0, 1, STest)
+            ReturnValue = Control_Get_CharName(0, 1, TextBuffer)
             If ReturnValue = 0 Then
-                lbCharName.Text = STest.ToString
+                lbCharName.Text = TextBuffer.ToString
             Else
                 lbCharName.Text = "Error " & ReturnValue.ToString
             End If
@@ -196,30 +196,30 @@ Public Class Form1
             End If
 
             ' Dataset 18 with sub-index 0 must match the write in SetRi18_Click.
-            ReturnValue = Control_Read_RIDataSet(0, 18, 0, STest)
+            ReturnValue = Control_Read_RIDataSet(0, 18, 0, TextBuffer)
             If ReturnValue = 0 Then
-                lbRi18.Text = STest.ToString
+                lbRi18.Text = TextBuffer.ToString
             Else
                 lbRi18.Text = "Error " & ReturnValue.ToString
             End If
 
-            ReturnValue = Control_Get_ActTestOrder(0, STest)
+            ReturnValue = Control_Get_ActTestOrder(0, TextBuffer)
             If ReturnValue = 0 Then
-                lbTestOrder.Text = STest.ToString
+                lbTestOrder.Text = TextBuffer.ToString
             Else
                 lbTestOrder.Text = "Error " & ReturnValue.ToString
             End If
 
-            ReturnValue = Control_Get_ActTestScheme(0, STest)
+            ReturnValue = Control_Get_ActTestScheme(0, TextBuffer)
             If ReturnValue = 0 Then
-                lbTestScheme.Text = STest.ToString
+                lbTestScheme.Text = TextBuffer.ToString
             Else
                 lbTestScheme.Text = "Error " & ReturnValue.ToString
             End If
 
-            ReturnValue = Control_Get_ActTestStep(0, STest)
+            ReturnValue = Control_Get_ActTestStep(0, TextBuffer)
             If ReturnValue = 0 Then
-                lbTestStep.Text = STest.ToString
+                lbTestStep.Text = TextBuffer.ToString
             Else
                 lbTestStep.Text = "Error " & ReturnValue.ToString
             End If
